@@ -1,6 +1,5 @@
 Option Strict On
 Option Explicit On 
-Imports System.Collections.IComparer
 Public Class AdvancedSortDialog
     Inherits System.Windows.Forms.Form
 
@@ -140,24 +139,24 @@ Public Class CustomEmployeeSort
         ' A SortDirection value not listed here matches no case, and the function returns 0.
         Select Case Me._SortDirection
             Case SortPossibilities.IDAscending
-                ' CInt(True) is -1 and CInt(False) is 0, so each case returns -1 when x should
-                ' come first and 0 otherwise.
-                Return CInt(CType(x, Employee).ID < CType(y, Employee).ID)
+                ' Each case compares the two strings ordinally, as < does under Option Compare
+                ' Binary; the descending cases swap them.
+                Return String.CompareOrdinal(CType(x, Employee).ID, CType(y, Employee).ID)
 
             Case SortPossibilities.IDDescending
-                Return CInt(CType(x, Employee).ID > CType(y, Employee).ID)
+                Return String.CompareOrdinal(CType(y, Employee).ID, CType(x, Employee).ID)
 
             Case SortPossibilities.LastNameAscending
-                Return CInt(CType(x, Employee).LastName < CType(y, Employee).LastName)
+                Return String.CompareOrdinal(CType(x, Employee).LastName, CType(y, Employee).LastName)
 
             Case SortPossibilities.LastNameDescending
-                Return CInt(CType(x, Employee).LastName > CType(y, Employee).LastName)
+                Return String.CompareOrdinal(CType(y, Employee).LastName, CType(x, Employee).LastName)
 
             Case SortPossibilities.FirstNameAscending
-                Return CInt(CType(x, Employee).FirstName < CType(y, Employee).FirstName)
+                Return String.CompareOrdinal(CType(x, Employee).FirstName, CType(y, Employee).FirstName)
 
             Case SortPossibilities.FirstNameDescending
-                Return CInt(CType(x, Employee).FirstName > CType(y, Employee).FirstName)
+                Return String.CompareOrdinal(CType(y, Employee).FirstName, CType(x, Employee).FirstName)
 
         End Select
     End Function
