@@ -49,6 +49,7 @@ Public Class Main
 		'first lets add a lot of stuff
 		For numPnts = 0 To 500000
 			' The loop bound is inclusive, so this adds 500,001 entries.
+			myGuid = Guid.NewGuid()
 			myList.Add(myGuid)
 		Next
 		' Only the Sort call falls between the two clock reads, so filling the list is not timed.

@@ -50,7 +50,9 @@ Public Class Utility
 		If empCollection Is Nothing Or lstBox Is Nothing Then _
 			Throw New ArgumentException("Must Instantiate empCollection AND lstBox Before Loading")
 
-		' Unlike the other overloads, this one does not clear the list box first.
+		'Clear lstBox items to Keep from Duplicating on Consecutive Calls
+		lstBox.Items.Clear()
+
 		Dim emp As Employee
 		For Each emp In empCollection
 			' For example, ID 12, LastName Lee and FirstName Ann show as "12: Lee, Ann".
@@ -107,8 +109,10 @@ Public Class Utility
 		If empCollection Is Nothing Then _
 			Throw New ArgumentException("empCollection Must Be Instantiated")
 
-		' The collection is not cleared, so repeated calls append. A failure partway leaves the
-		' earlier rows added.
+		' Clear empCollection to Avoid Duplication
+		empCollection.Clear()
+
+		' A failure partway leaves the earlier rows added.
 		Try
 			'Read the XMLDocument into the DataSet
 			ds.ReadXml("..\Employees.xml")
