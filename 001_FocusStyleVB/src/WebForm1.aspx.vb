@@ -62,20 +62,18 @@ Public Class WebForm1
                                                 ByVal focusForeColor As Color)
         Dim ctl As System.Web.UI.Control
         For Each ctl In parent.Controls
-            ' Matching controls fall through to the call below; any other control is searched for
-            ' children and then skipped, so children of a matched control are never visited.
-            If TypeOf ctl Is TextBox OrElse TypeOf ctl Is ListBox Then
-            ElseIf TypeOf ctl Is DropDownList Then
+            ' Matching controls are styled; any other control is searched for children instead,
+            ' so children of a matched control are never visited.
+            If TypeOf ctl Is TextBox OrElse TypeOf ctl Is ListBox OrElse TypeOf ctl Is DropDownList Then
+                ' TextBox, ListBox and DropDownList all derive from WebControl, so this cast always
+                ' holds here.
+                Me.SetInputControlColors(CType(ctl, WebControl), _
+                                       backColor, foreColor, focusBackColor, _
+                                       focusForeColor)
             Else
                 SetAllInputControlsColors(ctl, backColor, foreColor, _
                                           focusBackColor, focusForeColor)
-                Continue For
             End If
-            ' TextBox, ListBox and DropDownList all derive from WebControl, so this cast always
-            ' holds here.
-            Me.SetInputControlColors(CType(ctl, WebControl), _
-                                   backColor, foreColor, focusBackColor, _
-                                   focusForeColor)
         Next
     End Sub
 
