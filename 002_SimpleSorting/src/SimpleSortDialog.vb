@@ -47,8 +47,6 @@ Public Class SimpleSortDialog
     End Sub
 
     Private Sub btnSort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSort.Click
-        Dim intCtr As Integer
-
         ' The list is reloaded from the file each time so every sort starts from file order.
         ' Clearing first stops the IDs being appended twice.
         EmployeeIdListSorted.Clear()
@@ -73,7 +71,6 @@ Public Class SimpleSortDialog
     End Sub
 
     Private Sub btnReverseSort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReverseSort.Click
-        Dim intCtr As Integer
         Dim myReverser As New mySortReverserClass
 
         EmployeeIdListSorted.Clear()
