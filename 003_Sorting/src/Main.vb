@@ -55,9 +55,9 @@ Public Class Main
 		' Only the Sort call falls between the two clock reads, so filling the list is not timed.
 		StartTime = Now
 		myList.Sort()
-		' A tick is 100 nanoseconds, so dividing by 10,000,000 gives seconds; 25,000,000 ticks is
-		' 2.5 seconds.
-		Duration = CType(Now.Ticks - StartTime.Ticks, Double) / CType(10000000, Double)
+		' A tick is 100 nanoseconds, so dividing by TicksPerSecond (10,000,000) gives seconds;
+		' 25,000,000 ticks is 2.5 seconds.
+		Duration = (Now.Ticks - StartTime.Ticks) / TimeSpan.TicksPerSecond
 		MessageBox.Show("Sort Time for (500,000 guids) = " & Duration.ToString() & " seconds", "QuickSort Performance")
 	End Sub
 
